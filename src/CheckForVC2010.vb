@@ -23,6 +23,8 @@ Module CheckForVC2010
 
                 ' Check if the DisplayName contains "Microsoft Visual C++ 2010" and "x86"
                 If programName IsNot Nothing AndAlso programName.ToString().Contains("Microsoft Visual C++ 2010") AndAlso programName.ToString().Contains("x86 Redistributable") Then
+                    subKey.Close()
+                    uninstallKey.Close()
                     Return True ' Installed version found
                 End If
                 subKey.Close()
@@ -41,6 +43,8 @@ Module CheckForVC2010
 
                 ' Check if the DisplayName contains "Microsoft Visual C++ 2010" and "x86"
                 If programName IsNot Nothing AndAlso programName.ToString().Contains("Microsoft Visual C++ 2010") AndAlso programName.ToString().Contains("x86 Redistributable") Then
+                    subKey.Close()
+                    wowUninstallKey.Close()
                     Return True ' Installed version found
                 End If
                 subKey.Close()

@@ -11,7 +11,7 @@ Namespace My
                 If IO.File.Exists(installerPath) Then
                     ' Keeps the splash screen from covering the message box.
                     My.Forms.SplashScreen1.SendToBack()
-                    If MsgBox("The application requires 'Microsoft Visual C++ 2010 x86' to be installed." & vbCrLf & "Would you like me to install it right now.?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
+                    If MsgBox("The application requires 'Microsoft Visual C++ 2010 x86' to be installed." & vbCrLf & "Would you like me to install it right now.?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question) = MsgBoxResult.Yes Then
                         ' Blocks startup until the installer exits; the check is not run again
                         ' afterwards.
                         Process.Start(installerPath).WaitForExit()
