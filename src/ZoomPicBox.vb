@@ -37,7 +37,7 @@ Public Class ZoomPicBox
         End With
     End Sub
 
-    Private Sub PictureBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown, ZoomField.MouseDown
+    Private Sub ZoomPicBox_MouseDown(sender As Object, e As MouseEventArgs) Handles Me.MouseDown, ZoomField.MouseDown
         ' Move the PictureBox
         If (Me.ZoomField.Image Is Nothing) OrElse (e.Button <> MouseButtons.Left) Then Exit Sub
 
