@@ -5,7 +5,7 @@ Imports Microsoft.Win32
 Public Class BlurMe
 
     Private Class WinAPI
-        <DllImport("DwmApi.dll")>
+        <DllImport("dwmapi.dll")>
         Public Shared Function DwmExtendFrameIntoClientArea(ByVal hwnd As IntPtr, ByRef pMarInset As Types.MARGINS) As Integer
         End Function
 

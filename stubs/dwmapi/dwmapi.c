@@ -1,7 +1,6 @@
 /* Stand-in for Windows' desktop window manager library (dwmapi.dll), for running BlurMe under Mono.
    Nothing is drawn: each window's attributes are kept so that DwmGetWindowAttribute reads back
-   what DwmSetWindowAttribute last set. Built by Directory.Build.targets as libdwmapi.so, with
-   libDwmApi.so linked to it, since Mono keeps the case of each DllImport name. */
+   what DwmSetWindowAttribute last set. Built by Directory.Build.targets as libdwmapi.so. */
 #include <string.h>
 
 #define S_OK 0
